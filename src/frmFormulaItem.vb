@@ -1,0 +1,242 @@
+Imports System.Data.OleDb
+Imports System.Data.SQLite
+Public Class frmFormulaItem
+    Private flag As Boolean
+    Private ok As Boolean
+    Private pos As Integer
+    Private context, s, str, filename As String
+    Private i, j, k As Integer
+    Private result As Object
+
+    Sub EnableText(ByVal enable As Boolean)
+        txtscript.Enabled = enable
+        txtshort.Enabled = enable
+        txtformula.Enabled = enable
+        txtformat.Enabled = enable
+        chkactive.Enabled = enable
+    End Sub
+
+    Sub EnableButton(ByVal enable As Boolean)
+        cmdadd.Enabled = enable
+        cmdedit.Enabled = enable
+        cmdsave.Enabled = Not (enable)
+        cmddelete.Enabled = enable
+        cmdcancel.Enabled = Not (enable)
+    End Sub
+    Sub ClearText()
+        txtscript.Clear()
+        txtshort.Clear()
+        txtformula.Clear()
+        txtformat.Text = "#####.##"
+        chkactive.Checked = False
+    End Sub
+
+    Private Sub frmFormulaItem_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            da = New OleDbDataAdapter("select * from formulamaster", con)
+            ShowGrid()
+            Call EnableText(False)
+            Call EnableButton(True)
+        Catch ex As Exception
+            MsgBox(ex.Message + ex.StackTrace, MsgBoxStyle.OkOnly, "Error")
+        End Try
+    End Sub
+
+    Private Sub ShowGrid()
+        Try
+            Dim dt As New DataTable
+            ' Each refresh fills a new table, so rows are never added twice.
+            da.Fill(dt)
+            lblcount.Text = dt.Rows.Count & " Records"
+            dgitem.DataSource = dt
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub cmdadd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdadd.Click
+        context = "Add"
+        Call EnableText(True)
+        Call EnableButton(False)
+        Call ClearText()
+        chkactive.Checked = True
+
+        txtscript.Focus()
+    End Sub
+
+    Private Sub cmdedit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdedit.Click
+        If txtscript.Text = "" Then
+            Exit Sub
+        End If
+        context = "Edit"
+        EnableText(True)
+        Call EnableButton(False)
+        ' The script name is the key in the update's where clause, so it is locked during an edit.
+        txtscript.Enabled = False
+        txtshort.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Script names are upper-cased when focus leaves the box, before Save runs the lookup and the
+    ''' insert.
+    ''' </summary>
+    Private Sub txtscript_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtscript.Validated
+        txtscript.Text = StrConv(txtscript.Text, VbStrConv.Uppercase)
+    End Sub
+
+    Private Sub dgitem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgitem.Click
+        ' While Save is enabled an add or edit is in progress, so grid clicks are ignored to keep
+        ' the typed values.
+        If (cmdsave.Enabled = True) Then
+            Exit Sub
+        Else
+            pos = dgitem.CurrentRowIndex
+            txtscript.Text = dgitem.Item(pos, 0)
+            txtshort.Text = dgitem.Item(pos, 1)
+            txtformula.Text = dgitem.Item(pos, 2)
+            txtformat.Text = dgitem.Item(pos, 3)
+            chkactive.Checked = dgitem.Item(pos, 4)
+        End If
+    End Sub
+
+    Private Sub cmddelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmddelete.Click
+        Try
+            ' Rows in scriptinfo are deleted before the formulamaster row. The error message
+            ' treats any failure as a related-record conflict.
+            com1 = New OleDbCommand("delete from scriptinfo where scriptname=? ", con)
+            com1.Parameters.AddWithValue("?", txtscript.Text)
+            com1.ExecuteNonQuery()
+
+            com = New OleDbCommand("delete from formulamaster where scriptname=? ", con)
+            com.Parameters.AddWithValue("?", txtscript.Text)
+            com.ExecuteNonQuery()
+
+            MsgBox("Record Deleted", MsgBoxStyle.OkOnly, "Delete Record")
+            Call ClearText()
+            Call ShowGrid()
+        Catch ex As Exception
+            MsgBox("Child Table have Records Related to this.First remove records from child table." & vbCrLf & ex.Message, _
+                  MsgBoxStyle.OkOnly, "First Remove Data from Child Table")
+        End Try
+    End Sub
+
+    Sub checkAlready()
+        com = New OleDbCommand("select * from formulamaster where scriptname=? ", con)
+        com.Parameters.AddWithValue("?", txtscript.Text)
+        dr = com.ExecuteReader
+        If (dr.Read = True) Then
+            flag = True
+            MsgBox("Record Already Exist.", MsgBoxStyle.OkOnly, "Exist")
+        End If
+        dr.Close()
+    End Sub
+
+    Private Sub cmdsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdsave.Click
+        ' CheckFormula only ever sets ok to False on failure, so ok is reset here before each
+        ' attempt.
+        ok = True
+        Call CheckFormula()
+        If ok Then
+            Try
+                ' An empty script name writes nothing, but the form is still reset.
+                If txtscript.Text <> "" Then
+                    If context = "Add" Then
+                        ' checkAlready only ever sets flag to True, so it is cleared before the
+                        ' check.
+                        flag = False
+                        Call checkAlready()
+                        If flag = False Then
+                            ' The positional values assume formulamaster's column order is
+                            ' scriptname, shortname, formula, valueformat, active. The grid reads
+                            ' columns 0 to 4 in the same order.
+                            com = New OleDbCommand("insert into formulamaster values (?,?,?,?,? ) ", con)
+                            com.Parameters.AddWithValue("?", txtscript.Text)
+                            com.Parameters.AddWithValue("?", txtshort.Text)
+                            com.Parameters.AddWithValue("?", txtformula.Text)
+                            com.Parameters.AddWithValue("?", txtformat.Text)
+                            com.Parameters.AddWithValue("?", chkactive.Checked)
+                            com.ExecuteNonQuery()
+                            ' The value list must have one entry per part_query column: the short
+                            ' name, the computed value, then fixed literals. Only Add creates this
+                            ' row; Edit leaves itemdata unchanged.
+                            scom1 = New SQLiteCommand("insert into itemdata(" & part_query & ") values (@shortname," & _
+                                                      Val(result) & ",2,0,2,0,2,0,2,0,2,0,2,0,2,0,2,0,2,0,2,0,2,0,2,0,2,0,2,0,2)", scon)
+                            scom1.Parameters.AddWithValue("@shortname", txtshort.Text)
+                            scom1.ExecuteNonQuery()
+                            MsgBox("Record Saved", MsgBoxStyle.OkOnly, "Insert Record")
+                        End If
+                    Else
+                        com = New OleDbCommand("update formulamaster set shortname=?,formula=?,valueformat=?,active=? where scriptname=? ", con)
+                        com.Parameters.AddWithValue("?", txtshort.Text)
+                        com.Parameters.AddWithValue("?", txtformula.Text)
+                        com.Parameters.AddWithValue("?", txtformat.Text)
+                        com.Parameters.AddWithValue("?", chkactive.Checked)
+                        com.Parameters.AddWithValue("?", txtscript.Text)
+                        com.ExecuteNonQuery()
+
+                        MsgBox("Record Updated", MsgBoxStyle.OkOnly, "Update Record")
+                    End If
+                End If
+                Call ClearText()
+                Call EnableText(False)
+                Call EnableButton(True)
+                Call ShowGrid()
+            Catch ex As Exception
+                MsgBox(ex.Message + ex.StackTrace, MsgBoxStyle.OkOnly, "Error")
+            End Try
+        End If
+    End Sub
+    Private Sub cmdclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdclose.Click
+        Me.Close()
+    End Sub
+
+    Private Sub cmdcancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdcancel.Click
+        Call ClearText()
+        Call EnableText(False)
+        Call EnableButton(True)
+        Call ShowGrid()
+        Me.Label2.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Replaces each space-separated token that names an itemdata row with that item's value from
+    ''' the second part_query column, then evaluates the text with DataTable.Compute. With A=10 and
+    ''' B=5, "A + B" becomes "10 + 5" and gives 15. Any failure clears ok, which blocks the save.
+    ''' </summary>
+    Private Sub CheckFormula()
+        Try
+            Dim scriptname(25), s, ans As String
+            ans = txtformula.Text
+            s = ans
+            ' Split breaks only on single spaces, so item names must be separated by spaces to be
+            ' found.
+            scriptname = ans.Split(" ")
+
+            For i = 0 To UBound(scriptname)
+                s = scriptname(i)
+                scom1 = New SQLiteCommand("select " & part_query & " from itemdata where itemname=@itemname ", scon)
+                scom1.Parameters.AddWithValue("@itemname", s)
+                sdr1 = scom1.ExecuteReader
+                If sdr1.Read Then
+                    ' Replace acts on the whole expression, so every occurrence of the token text
+                    ' is replaced.
+                    ans = ans.Replace(s, sdr1(1))
+                End If
+                sdr1.Close()
+            Next
+
+            Dim dt As New DataTable
+            result = dt.Compute(ans, Nothing)
+            ok = True
+            ' The format from txtformat decides the text that the insert later reads back with
+            ' Val.
+            result = Format(result, txtformat.Text)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Error in Expression")
+            ok = False
+        End Try
+    End Sub
+
+    Private Sub txtformula_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtformula.Validated
+    End Sub
+End Class
