@@ -199,38 +199,13 @@ Public Class frmFormulaItem
     End Sub
 
     ''' <summary>
-    ''' Replaces each space-separated token that names an itemdata row with that item's value from
-    ''' the second part_query column, then evaluates the text with DataTable.Compute. With A=10 and
-    ''' B=5, "A + B" becomes "10 + 5" and gives 15. Any failure clears ok, which blocks the save.
+    ''' Evaluates the formula as the extraction does (MainModule.EvaluateFormula). Any failure
+    ''' clears ok, which blocks the save.
     ''' </summary>
     Private Sub CheckFormula()
         Try
-            Dim scriptname(25), s, ans As String
-            ans = txtformula.Text
-            s = ans
-            ' Split breaks only on single spaces, so item names must be separated by spaces to be
-            ' found.
-            scriptname = ans.Split(" ")
-
-            For i = 0 To UBound(scriptname)
-                s = scriptname(i)
-                scom1 = New SQLiteCommand("select " & part_query & " from itemdata where itemname=@itemname ", scon)
-                scom1.Parameters.AddWithValue("@itemname", s)
-                sdr1 = scom1.ExecuteReader
-                If sdr1.Read Then
-                    ' Replace acts on the whole expression, so every occurrence of the token text
-                    ' is replaced.
-                    ans = ans.Replace(s, sdr1(1))
-                End If
-                sdr1.Close()
-            Next
-
-            Dim dt As New DataTable
-            result = dt.Compute(ans, Nothing)
+            result = EvaluateFormula(txtformula.Text, txtformat.Text, scon)
             ok = True
-            ' The format from txtformat decides the text that the insert later reads back with
-            ' Val.
-            result = Format(result, txtformat.Text)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Error in Expression")
             ok = False

@@ -1,6 +1,7 @@
 Imports System.IO
 Imports System.Text
 Imports System.Data.OleDb
+Imports System.Data.SQLite
 
 Partial Public Class frmMain
     Dim i As Integer
@@ -109,7 +110,7 @@ Partial Public Class frmMain
         NoCols = NoCols + 1
 
     End Sub
-    Private Sub frmMain_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmMain_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Every activation rebuilds the list and clears its check marks, which come back only from
         ' colstr; colstr changes only in SaveToFile and RestoreFromFile.
         FillColumns()
@@ -121,13 +122,8 @@ Partial Public Class frmMain
             Next
         End If
     End Sub
-    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' To enable or disable button 
-        cmdstopextract.Enabled = False
-        cmdconnect.Enabled = False
-        cmddisconnect.Enabled = False
-        cmdstartpost.Enabled = False
-        cmdstoppost.Enabled = False
+    ''' <summary>Shows Register or UnRegister as isRegisteredUser says.</summary>
+    Friend Sub ShowRegistration()
         ' register Show or Unregister
         If isRegisteredUser = True Then
             mnuregister.Visible = False
@@ -136,6 +132,15 @@ Partial Public Class frmMain
             mnuregister.Visible = True
             mnuunregister.Visible = False
         End If
+    End Sub
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' To enable or disable button 
+        cmdstopextract.Enabled = False
+        cmdconnect.Enabled = False
+        cmddisconnect.Enabled = False
+        cmdstartpost.Enabled = False
+        cmdstoppost.Enabled = False
+        ShowRegistration()
         flag = False
         ' Database connection
         Connect()
@@ -382,6 +387,221 @@ Partial Public Class frmMain
             Catch ex As Exception
             End Try
         End If
+    End Sub
+
+    Private Sub cmdstartextract_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdstartextract.Click
+        gFlag = False
+        gCounter = 0
+        txtodindelay.Enabled = False
+        cmdstartextract.Enabled = False
+        cmdstopextract.Enabled = True
+        cmdconnect.Enabled = True
+        C_Extract = New Threading.Thread(AddressOf ExtractData)
+        C_Extract.IsBackground = True
+        C_Extract.Start()
+        Timer1.Start()
+        Timer2.Start()
+    End Sub
+
+    ''' <summary>
+    ''' The extraction, on C_Extract until gFlag is set: every refresh interval the rows that
+    ''' ReadData gathered in StrData update itemdata, through connections of its own.
+    ''' </summary>
+    Private Sub ExtractData()
+        Dim ocon As New OleDbConnection(MasterConnectionString())
+        Dim icon As New SQLiteConnection(ItemConnectionString())
+        ocon.Open()
+        icon.Open()
+        Dim last As String = ""
+        Do Until gFlag
+            Dim data As String = StrData
+            GlobalTexttest = data
+            ' Passes with no new data are counted; Timer1 reports them from the fifth on.
+            If data = "" OrElse data = last Then
+                gCounter = gCounter + 1
+            Else
+                gCounter = 0
+                last = data
+                Try
+                    UpdateItems(data, ocon, icon)
+                Catch ex As Exception
+                    GlobalText = GlobalText.Insert(0, ex.Message & vbCrLf)
+                End Try
+            End If
+            Threading.Thread.Sleep(gDelay)
+        Loop
+        ocon.Close()
+        icon.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Each row is Symbol, then the columns of Column Names. A row whose symbol is an active
+    ''' script gives the item named by its short name (with the expiry suffix where the script
+    ''' uses it) the checked columns' values; then every active formula is evaluated again.
+    ''' </summary>
+    Private Sub UpdateItems(ByVal data As String, ByVal ocon As OleDbConnection, ByVal icon As SQLiteConnection)
+        Dim expiryField As Integer = 0
+        Dim cmd As New OleDbCommand("select * from columnnames", ocon)
+        Dim reader As OleDbDataReader = cmd.ExecuteReader
+        If reader.Read Then
+            For n As Integer = 1 To 15
+                If reader("column" & n).ToString = "Expiry Date" Then expiryField = n
+            Next
+        End If
+        reader.Close()
+        Dim scripts As New DataTable
+        Dim adapter As New OleDbDataAdapter("select * from scriptmaster", ocon)
+        adapter.Fill(scripts)
+        Dim rowsOfScript As New Dictionary(Of String, Integer)
+        For Each line As String In data.Split(New String() {vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+            Dim fields() As String = line.Split(vbTab)
+            For Each script As DataRow In scripts.Rows
+                If script("active") AndAlso script("scriptname").ToString = fields(0).Trim Then
+                    Dim itemname As String = script("shortname").ToString
+                    If script("Useexpiry") Then
+                        If NumberSystem Then
+                            rowsOfScript(itemname) = If(rowsOfScript.ContainsKey(itemname), rowsOfScript(itemname), 0) + 1
+                            itemname = itemname & rowsOfScript(itemname)
+                        ElseIf expiryField > 0 AndAlso expiryField < fields.Length Then
+                            itemname = itemname & Sep & System.Text.RegularExpressions.Regex.Match(fields(expiryField), "[A-Za-z]{3}").Value.ToUpper
+                        End If
+                    End If
+                    Dim values As New Dictionary(Of Integer, String)
+                    For Each index As Integer In chklstcols.CheckedIndices
+                        If index + 1 < fields.Length Then values(index + 1) = fields(index + 1).Trim
+                    Next
+                    SetItem(itemname, values, icon)
+                    Exit For
+                End If
+            Next
+        Next
+        Dim formulas As New DataTable
+        adapter = New OleDbDataAdapter("select * from formulamaster", ocon)
+        adapter.Fill(formulas)
+        For Each formula As DataRow In formulas.Rows
+            If formula("active") Then
+                Dim values As New Dictionary(Of Integer, String)
+                values(1) = Val(EvaluateFormula(formula("formula"), formula("valueformat"), icon))
+                SetItem(formula("shortname"), values, icon)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Gives an item the values of the column numbers in values, each with its change mark:
+    ''' 1 up, 0 down, 2 unchanged. An item met for the first time is inserted, its marks 2.
+    ''' </summary>
+    Private Sub SetItem(ByVal itemname As String, ByVal values As Dictionary(Of Integer, String), ByVal icon As SQLiteConnection)
+        Dim cmd As New SQLiteCommand("select " & part_query & " from itemdata where itemname=@itemname", icon)
+        cmd.Parameters.AddWithValue("@itemname", itemname)
+        Dim reader As SQLiteDataReader = cmd.ExecuteReader
+        Dim found As Boolean = reader.Read
+        Dim old As New Dictionary(Of Integer, Double)
+        For Each n As Integer In values.Keys
+            old(n) = If(found, Val(reader(2 * n - 1).ToString), Val(values(n)))
+        Next
+        reader.Close()
+        If Not found Then
+            cmd = New SQLiteCommand("insert into itemdata(" & part_query & ") values (@itemname" & String.Concat(Enumerable.Repeat(",0,2", 15)) & ")", icon)
+            cmd.Parameters.AddWithValue("@itemname", itemname)
+            cmd.ExecuteNonQuery()
+        End If
+        For Each n As Integer In values.Keys
+            cmd = New SQLiteCommand("update itemdata set value" & n & "=@value,change" & n & "=@change where itemname=@itemname", icon)
+            cmd.Parameters.AddWithValue("@value", values(n))
+            cmd.Parameters.AddWithValue("@change", If(Val(values(n)) > old(n), 1, If(Val(values(n)) < old(n), 0, 2)))
+            cmd.Parameters.AddWithValue("@itemname", itemname)
+            cmd.ExecuteNonQuery()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The items as one text for the server and the web address: for each itemdata row its
+    ''' itemname, "=", and its next NoCols - 1 fields joined by ","; the rows joined by "&amp;".
+    ''' </summary>
+    Private Function ItemsText(ByVal icon As SQLiteConnection) As String
+        Dim items As New DataTable
+        Dim adapter As New SQLiteDataAdapter("select " & part_query & " from itemdata", icon)
+        adapter.Fill(items)
+        Dim rows As New List(Of String)
+        For Each row As DataRow In items.Rows
+            Dim fields As New List(Of String)
+            For n As Integer = 1 To NoCols - 1
+                fields.Add(row(n).ToString)
+            Next
+            rows.Add(row(0) & "=" & String.Join(",", fields))
+        Next
+        global2 = String.Join("&", rows)
+        Return global2
+    End Function
+
+    Private Sub cmdconnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdconnect.Click
+        Dim client As New Net.Sockets.TcpClient
+        Try
+            client.Connect(txtserverip.Text, CInt(txtport.Text))
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Connect Error")
+            Exit Sub
+        End Try
+        txtserverip.Enabled = False
+        txtport.Enabled = False
+        cmdconnect.Enabled = False
+        cmddisconnect.Enabled = True
+        cmdstartpost.Enabled = True
+        gPFlag = False
+        C_Post = New Threading.Thread(Sub() PostToServer(client))
+        C_Post.IsBackground = True
+        C_Post.Start()
+    End Sub
+
+    ''' <summary>Sends the items as one line every refresh interval until gPFlag is set, then closes the connection.</summary>
+    Private Sub PostToServer(ByVal client As Net.Sockets.TcpClient)
+        Dim icon As New SQLiteConnection(ItemConnectionString())
+        icon.Open()
+        Try
+            Dim writer As New StreamWriter(client.GetStream())
+            Do Until gPFlag
+                writer.WriteLine(ItemsText(icon))
+                writer.Flush()
+                Threading.Thread.Sleep(gDelay)
+            Loop
+        Catch ex As Exception
+            GlobalText = GlobalText.Insert(0, ex.Message & vbCrLf)
+        End Try
+        client.Close()
+        icon.Close()
+    End Sub
+
+    Private Sub cmdstartpost_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdstartpost.Click
+        txtpostURL.Enabled = False
+        txtpostinterval.Enabled = False
+        cmdstartpost.Enabled = False
+        cmdstoppost.Enabled = True
+        gSFlag = False
+        Dim url As String = txtpostURL.Text
+        Dim interval As Double = Val(txtpostinterval.Text) * 1000
+        C_PostS = New Threading.Thread(Sub() PostToURL(url, interval))
+        C_PostS.IsBackground = True
+        C_PostS.Start()
+    End Sub
+
+    ''' <summary>Posts the items to the PostData URL every interval (ms) until gSFlag is set.</summary>
+    Private Sub PostToURL(ByVal url As String, ByVal interval As Double)
+        Dim icon As New SQLiteConnection(ItemConnectionString())
+        icon.Open()
+        Do Until gSFlag
+            Try
+                Using web As New Net.WebClient
+                    web.Headers(Net.HttpRequestHeader.ContentType) = "application/x-www-form-urlencoded"
+                    web.UploadString(url, ItemsText(icon))
+                End Using
+                GlobalText = GlobalText.Insert(0, "Data Posted on Server." & Now & vbCrLf)
+            Catch ex As Exception
+                GlobalText = GlobalText.Insert(0, ex.Message & vbCrLf)
+            End Try
+            Threading.Thread.Sleep(interval)
+        Loop
+        icon.Close()
     End Sub
 
     Public Sub SaveToFile()
