@@ -58,7 +58,7 @@ Public Module Harness
         MainModule.Main()
         started.Stop()
         answerer.Stop()
-        If failure IsNot Nothing Then Throw failure
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
     Private Sub AnswerMessageBoxes()
