@@ -80,3 +80,53 @@ Public Class ExtractTests
                End Sub)
     End Sub
 End Class
+
+<TestFixture>
+Public Class StopExtractTests
+    <SetUp>
+    Public Sub SetUp()
+        FreshStart()
+    End Sub
+
+    <Test>
+    Public Sub SameDataForFivePassesIsLogged()
+        RunApp(Sub(main)
+                   ExtractTests.StartExtract(main)
+                   WaitFor(Function() Ctl(main, "rtbprocess").Text.Contains("Data Update Stopped thru Odin."))
+                   Assert.GreaterOrEqual(gCounter, 5)
+               End Sub)
+    End Sub
+
+    <Test>
+    Public Sub StopExtractEndsTheExtraction()
+        RunApp(Sub(main)
+                   ExtractTests.StartExtract(main)
+                   Dim extraction As Threading.Thread = C_Extract
+                   Ctl(main, "cmdstopextract").PerformClick()
+                   Assert.IsTrue(extraction.Join(5000))
+                   Assert.IsFalse(Ctl(main, "Timer1").Enabled)
+                   Assert.IsFalse(Ctl(main, "Timer2").Enabled)
+                   Assert.IsTrue(Ctl(main, "cmdstartextract").Enabled)
+                   Assert.IsTrue(Ctl(main, "txtodindelay").Enabled)
+                   Assert.IsFalse(Ctl(main, "cmdstopextract").Enabled)
+                   Assert.IsFalse(Ctl(main, "cmdconnect").Enabled)
+               End Sub)
+    End Sub
+
+    <Test>
+    Public Sub StopExtractRefusesWhileConnected()
+        Dim server As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        server.Start()
+        RunApp(Sub(main)
+                   ExtractTests.StartExtract(main)
+                   Ctl(main, "txtserverip").Text = "127.0.0.1"
+                   Ctl(main, "txtport").Text = CType(server.LocalEndpoint, Net.IPEndPoint).Port
+                   Ctl(main, "cmdconnect").PerformClick()
+                   Ctl(main, "cmdstopextract").PerformClick()
+                   Assert.That(Messages, Has.Some.EqualTo("Stop Error: Please Disconnect To Server First and then click on Stop Extract"))
+                   Assert.IsTrue(C_Extract.IsAlive)
+                   Assert.IsTrue(Ctl(main, "Timer1").Enabled)
+               End Sub)
+        server.Stop()
+    End Sub
+End Class
