@@ -319,19 +319,20 @@ Partial Public Class frmMain
             ' The command makes the list view copy its rows to the clipboard, so the clipboard has
             ' to be read after it and before the next window is asked.
             SendMessage(hWnd, WM_COMMAND, W_PARA, IntPtr.Zero)
-            StrData = StrData & CStr(Clipboard.GetText())
+            WindowText = CStr(Clipboard.GetText())
             SendMessage(hWnd, 775, 0&, IntPtr.Zero)
         End If
     End Function
 
     Private Sub ReadData()
         Try
-            StrData = ""
+            Dim data As String = ""
             ' StrData is rebuilt on each tick by joining the clipboard text of every checked
-            ' window, in order of list position.
+            ' window, in order of list position; the extraction reads it whole, never half built.
             For Each indexChecked As Object In chklstmwatch.CheckedIndices
-                WindowText(chldwnds(indexChecked))
+                data = data & WindowText(chldwnds(indexChecked))
             Next
+            StrData = data
         Catch ex As Exception
             MsgBox(ex.Message & ex.StackTrace, , "Error")
         End Try

@@ -91,7 +91,6 @@ intptr_t SendMessageA(intptr_t hwnd, int msg, intptr_t wparam, intptr_t lparam) 
         snprintf(command, sizeof command, "xclip -selection clipboard -i < '%s/%s' >/dev/null 2>&1",
                  getenv("ODIN_TERMINAL"), watch[hwnd - 200]);
         if (system(command) != 0) return 0;
-        usleep(100000);
     }
     return 0;
 }

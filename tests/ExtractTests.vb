@@ -34,7 +34,7 @@ Public Class ExtractTests
         Ctl(main, "chklstcols").SetItemChecked(0, True)
         Ctl(main, "chklstcols").SetItemChecked(2, True)
         Ctl(main, "cmdstartextract").PerformClick()
-        WaitFor(Function() Item("SPREAD", "value1") = "260")
+        WaitFor(Function() Item("SPREAD", "value1") = "260" AndAlso Item("NF", "value1") IsNot Nothing)
     End Sub
 
     <Test>

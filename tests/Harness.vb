@@ -30,6 +30,7 @@ Public Module Harness
         Messages.Clear()
         Answers.Clear()
         SelOdin = Nothing
+        StrData = ""
     End Sub
 
     ''' <summary>Runs Sub Main; action gets the main window once it is open, then every window closes.</summary>
@@ -49,6 +50,12 @@ Public Module Harness
                                      gFlag = True
                                      gPFlag = True
                                      gSFlag = True
+                                     For Each worker As Threading.Thread In {C_Extract, C_Post, C_PostS}
+                                         If worker IsNot Nothing Then worker.Join(5000)
+                                     Next
+                                     C_Extract = Nothing
+                                     C_Post = Nothing
+                                     C_PostS = Nothing
                                      For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
                                          open.Close()
                                      Next
