@@ -115,18 +115,13 @@ Public Class StopExtractTests
 
     <Test>
     Public Sub StopExtractRefusesWhileConnected()
-        Dim server As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        server.Start()
         RunApp(Sub(main)
                    ExtractTests.StartExtract(main)
-                   Ctl(main, "txtserverip").Text = "127.0.0.1"
-                   Ctl(main, "txtport").Text = CType(server.LocalEndpoint, Net.IPEndPoint).Port
-                   Ctl(main, "cmdconnect").PerformClick()
+                   PostTests.ConnectToServer(main)
                    Ctl(main, "cmdstopextract").PerformClick()
                    Assert.That(Messages, Has.Some.EqualTo("Stop Error: Please Disconnect To Server First and then click on Stop Extract"))
                    Assert.IsTrue(C_Extract.IsAlive)
                    Assert.IsTrue(Ctl(main, "Timer1").Enabled)
                End Sub)
-        server.Stop()
     End Sub
 End Class

@@ -17,7 +17,7 @@ Public Class PostTests
     End Function
 
     ''' <summary>Connect To Server, to a listener of the test's, enables Start Postdata.</summary>
-    Private Shared Sub ConnectToServer(ByVal main As frmMain)
+    Friend Shared Sub ConnectToServer(ByVal main As frmMain)
         Dim server As New TcpListener(IPAddress.Loopback, 0)
         server.Start()
         Ctl(main, "txtserverip").Text = "127.0.0.1"
