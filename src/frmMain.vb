@@ -423,11 +423,15 @@ Partial Public Class frmMain
             Else
                 gCounter = 0
                 last = data
-                Try
-                    UpdateItems(data, ocon, icon)
-                Catch ex As Exception
-                    GlobalText = GlobalText.Insert(0, ex.Message & vbCrLf)
-                End Try
+                ' The grid and the senders see a pass's items all at once.
+                Using pass As SQLiteTransaction = icon.BeginTransaction()
+                    Try
+                        UpdateItems(data, ocon, icon)
+                    Catch ex As Exception
+                        GlobalText = GlobalText.Insert(0, ex.Message & vbCrLf)
+                    End Try
+                    pass.Commit()
+                End Using
             End If
             Threading.Thread.Sleep(gDelay)
         Loop
