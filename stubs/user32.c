@@ -12,7 +12,6 @@
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>
-#include <unistd.h>
 
 #define WM_GETTEXT 0x0D
 #define WM_GETTEXTLENGTH 0x0E
