@@ -1,3 +1,4 @@
+Imports System.Collections
 Imports System.Net
 Imports System.Net.Sockets
 
@@ -67,12 +68,8 @@ Public Class PostTests
         Dim port As Integer = FreePort()
         Dim receiver As Process = Process.Start(New ProcessStartInfo("python3", Path.Combine(AppPath, "..", "stubs", "receiver.py") & " " & port) With
                                                 {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim bodies As New List(Of String)
-        AddHandler receiver.OutputDataReceived, Sub(sender, e)
-                                                    SyncLock bodies
-                                                        bodies.Add(e.Data)
-                                                    End SyncLock
-                                                End Sub
+        Dim bodies As New Concurrent.ConcurrentQueue(Of String)
+        AddHandler receiver.OutputDataReceived, Sub(sender, e) bodies.Enqueue(e.Data)
         receiver.BeginOutputReadLine()
         Try
             RunApp(Sub(main)
