@@ -36,6 +36,7 @@ Partial Public Class frmMain
             Application.Exit()
             Application.ExitThread()
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Error")
         End Try
     End Sub
     Private Sub FillColumns()
@@ -111,12 +112,16 @@ Partial Public Class frmMain
 
     End Sub
     Private Sub frmMain_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        ' Every activation rebuilds the list and clears its check marks, which come back only from
-        ' colstr; colstr changes only in SaveToFile and RestoreFromFile.
+        ' Every activation rebuilds the list, so that it follows Column Names, and clears its check
+        ' marks; the marks it had come back by name, quoted as in colstr.
+        Dim checkedNow As String = ""
+        For Each o In chklstcols.CheckedItems
+            checkedNow = checkedNow & "'" & o & "'"
+        Next
         FillColumns()
-        If colstr <> "" Then
+        If checkedNow <> "" Then
             For i = 0 To chklstcols.Items.Count - 1
-                If colstr.Contains(chklstcols.Items(i)) = True Then
+                If checkedNow.Contains("'" & chklstcols.Items(i) & "'") = True Then
                     chklstcols.SetItemChecked(i, True)
                 End If
             Next
@@ -148,8 +153,9 @@ Partial Public Class frmMain
         FillColumns()
 
         RestoreFromFile()
-        If txtodindelay.Text = "" Then
-            ' With no saved delay the refresh rate defaults to 10 seconds, that is 10000 ms.
+        If Not IsNumeric(txtodindelay.Text) Then
+            ' With no saved delay, or one that is no number, the refresh rate defaults to 10
+            ' seconds, that is 10000 ms.
             txtodindelay.Text = 10
         End If
         ' Seconds become milliseconds, e.g. 2.5 gives 2500.
@@ -249,7 +255,8 @@ Partial Public Class frmMain
 
     Public Function GetWindows(ByVal ParentWindowHandle As IntPtr) As IntPtr()
 
-        ' Holds child handles in slots 0 to 10, one slot per child window visited.
+        ' Holds child handles in slots 0 to 10, one slot per listed child window; it grows past
+        ' eleven.
         Dim wndChildren(10) As IntPtr
         Dim wndTemp As IntPtr
         i = 0
@@ -258,25 +265,24 @@ Partial Public Class frmMain
 
         While wndTemp.Equals(IntPtr.Zero) = False
 
-            'Accessing each child window.............
-
-            wndChildren(i) = FindWindowEx(wndTemp, wndChildren(i), "SysListView32", "")
-
             'Getting length of Window title of current window..........
             len = SendMessage(wndTemp, WM_GETTEXTLENGTH, 0&, 0&)
             If len > 0 Then
+                'Accessing each child window.............
+                If i > UBound(wndChildren) Then ReDim Preserve wndChildren(i)
+                wndChildren(i) = FindWindowEx(wndTemp, wndChildren(i), "SysListView32", "")
+
                 len = len + 1
                 Dim sBuffer As StringBuilder = New StringBuilder(len)
                 SendMessage(wndTemp, WM_GETTEXT, len, sBuffer)
-                ' ReadData indexes chldwnds by the position of a checked list entry, so an entry
-                ' and a slot line up only while every earlier child added a caption here.
+                ' ReadData indexes chldwnds by the position of a checked list entry, so a child
+                ' takes a slot only when its caption is listed here.
                 chklstmwatch.Items.Add(sBuffer.ToString)
+                i = i + 1
 
             End If
 
             wndTemp = GetWindow(wndTemp, GW_HWNDNEXT)  'Getting Next window..............
-            ' The slot index advances for every child, even one with no caption and no list entry.
-            i = i + 1
 
         End While
         GetWindows = wndChildren
@@ -347,9 +353,9 @@ Partial Public Class frmMain
         TextBox2.Text = global2
         rtbprocess.Text = GlobalText
         ' A disabled Start button means extraction is running; while gCounter stays at 5 or more,
-        ' the stop message is put at the top of the log on every tick.
+        ' the stop message is put at the top of the log unless it is there already.
         If cmdstartextract.Enabled = False Then
-            If gCounter >= 5 Then
+            If gCounter >= 5 AndAlso Not GlobalText.StartsWith("Data Update Stopped thru Odin.") Then
                 GlobalText = GlobalText.Insert(0, "Data Update Stopped thru Odin." & Now & vbCrLf)
             End If
         End If
@@ -372,7 +378,8 @@ Partial Public Class frmMain
             End If
         Else
             Try
-                ' gFlag is set before the timers stop and C_Extract is released.
+                ' gFlag is set before the timers stop and C_Extract is released; releasing C_PostS
+                ' ends the posting too.
                 gFlag = True
                 Timer2.Stop()
                 Timer1.Stop()
@@ -414,7 +421,8 @@ Partial Public Class frmMain
         ocon.Open()
         icon.Open()
         Dim last As String = ""
-        Do Until gFlag
+        ' A released worker ends even when a new start has cleared gFlag again.
+        Do Until gFlag OrElse C_Extract IsNot Threading.Thread.CurrentThread
             Dim data As String = StrData
             GlobalTexttest = data
             ' Passes with no new data are counted; Timer1 reports them from the fifth on.
@@ -559,13 +567,13 @@ Partial Public Class frmMain
         C_Post.Start()
     End Sub
 
-    ''' <summary>Sends the items as one line every refresh interval until gPFlag is set, then closes the connection.</summary>
+    ''' <summary>Sends the items as one line every refresh interval until gPFlag is set or C_Post is released, then closes the connection.</summary>
     Private Sub PostToServer(ByVal client As Net.Sockets.TcpClient)
         Dim icon As New SQLiteConnection(ItemConnectionString())
         icon.Open()
         Try
             Dim writer As New StreamWriter(client.GetStream())
-            Do Until gPFlag
+            Do Until gPFlag OrElse C_Post IsNot Threading.Thread.CurrentThread
                 writer.WriteLine(ItemsText(icon))
                 writer.Flush()
                 Threading.Thread.Sleep(gDelay)
@@ -590,11 +598,11 @@ Partial Public Class frmMain
         C_PostS.Start()
     End Sub
 
-    ''' <summary>Posts the items to the PostData URL every interval (ms) until gSFlag is set.</summary>
+    ''' <summary>Posts the items to the PostData URL every interval (ms) until gSFlag is set or C_PostS is released.</summary>
     Private Sub PostToURL(ByVal url As String, ByVal interval As Double)
         Dim icon As New SQLiteConnection(ItemConnectionString())
         icon.Open()
-        Do Until gSFlag
+        Do Until gSFlag OrElse C_PostS IsNot Threading.Thread.CurrentThread
             Try
                 Using web As New Net.WebClient
                     web.Headers(Net.HttpRequestHeader.ContentType) = "application/x-www-form-urlencoded"
@@ -656,9 +664,9 @@ Partial Public Class frmMain
             ' This must run after FillColumns has loaded the items, or there is nothing to check.
             If colstr <> "" Then
                 For i = 0 To chklstcols.Items.Count - 1
-                    ' Matching is by substring, so an item is checked whenever its name appears
-                    ' anywhere in the saved list.
-                    If colstr.Contains(chklstcols.Items(i)) = True Then
+                    ' Matching is by quoted name, so a name inside another saved name is not
+                    ' checked.
+                    If colstr.Contains("'" & chklstcols.Items(i) & "'") = True Then
                         chklstcols.SetItemChecked(i, True)
                     End If
                 Next

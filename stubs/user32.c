@@ -4,6 +4,7 @@
  *   .caption     the caption of the terminal's main window (its title and edition, Diet or Client)
  *   any other    a market-watch window: the file's name is its caption, its lines are its rows,
  *                the fields tab-separated
+ *   a subfolder  a child window with no caption and no list view
  * Window handles: 1 another top-level window, 2 the terminal, 3 its MDI client, 100 + i the
  * market-watch windows, 200 + i their list views. WM_COMMAND with the edition's copy command
  * puts that window's file, read afresh, on the clipboard through xclip. */
@@ -42,7 +43,8 @@ static int load(void) {
     if (!d) return 0;
     struct dirent *e;
     while ((e = readdir(d)) && count < MAX_WATCH)
-        if (e->d_name[0] != '.') snprintf(watch[count++], sizeof watch[0], "%s", e->d_name);
+        if (e->d_name[0] != '.')  /* a subfolder's name keeps a trailing '/' */
+            snprintf(watch[count++], sizeof watch[0], "%s%s", e->d_name, e->d_type == DT_DIR ? "/" : "");
     closedir(d);
     qsort(watch, count, sizeof watch[0], compare);
     return count;
@@ -52,7 +54,7 @@ static const char *text_of(intptr_t hwnd) {
     int count = load();
     if (hwnd == 1) return "Untitled - Notepad";
     if (hwnd == 2) return caption;
-    if (hwnd >= 100 && hwnd < 100 + count) return watch[hwnd - 100];
+    if (hwnd >= 100 && hwnd < 100 + count) return strchr(watch[hwnd - 100], '/') ? "" : watch[hwnd - 100];
     return "";
 }
 
@@ -61,7 +63,8 @@ intptr_t FindWindowA(const char *cls, const char *title) { return 1; }
 intptr_t FindWindowExA(intptr_t parent, intptr_t after, const char *cls, const char *title) {
     int count = load();
     if (parent == 2 && cls && strcmp(cls, "MDIClient") == 0) return 3;
-    if (parent >= 100 && parent < 100 + count && cls && strcmp(cls, "SysListView32") == 0) return parent + 100;
+    if (parent >= 100 && parent < 100 + count && !strchr(watch[parent - 100], '/') && cls && strcmp(cls, "SysListView32") == 0)
+        return parent + 100;
     return 0;
 }
 

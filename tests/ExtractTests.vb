@@ -43,6 +43,11 @@ Public Class ExtractTests
                    Ctl(main, "cmbrefresh").PerformClick()
                    Assert.AreEqual({"MCX", "NSE"}, Texts(Ctl(main, "chklstmwatch").Items))
                    Assert.IsTrue(Ctl(main, "Timer2").Enabled)
+                   For n As Integer = 1 To 12
+                       File.WriteAllText(Path.Combine(Terminal, "W" & n), "NIFTY" & vbTab & n & vbLf)
+                   Next
+                   Ctl(main, "cmbrefresh").PerformClick()
+                   Assert.AreEqual(14, Ctl(main, "chklstmwatch").Items.Count)
                    Application.CommonAppDataRegistry.SetValue("Title", "No Such Terminal")
                    Ctl(main, "cmbrefresh").PerformClick()
                    Assert.That(Messages, Has.Some.EqualTo("OdinToPostApp: Application not found!"))
@@ -53,6 +58,8 @@ Public Class ExtractTests
 
     <Test>
     Public Sub StartExtractNamesAndUpdatesTheItems()
+        ' A child window with no caption comes first; the list's entries still read their own windows.
+        Directory.CreateDirectory(Path.Combine(Terminal, "A"))
         RunApp(Sub(main)
                    StartExtract(main)
                    Assert.AreEqual("62150.00", Item("GOLD-FEB", "value1"))
@@ -101,7 +108,18 @@ Public Class StopExtractTests
     Public Sub StopExtractEndsTheExtraction()
         RunApp(Sub(main)
                    ExtractTests.StartExtract(main)
+                   PostTests.ConnectToServer(main)
+                   Ctl(main, "txtpostURL").Text = "http://127.0.0.1:" & PostTests.FreePort() & "/"
+                   Ctl(main, "txtpostinterval").Text = "1"
+                   Ctl(main, "cmdstartpost").PerformClick()
+                   Ctl(main, "cmddisconnect").PerformClick()
+                   Dim posting As Threading.Thread = C_PostS
                    Dim extraction As Threading.Thread = C_Extract
+                   Ctl(main, "cmdstopextract").PerformClick()
+                   Ctl(main, "cmdstartextract").PerformClick()
+                   Assert.IsTrue(extraction.Join(5000))
+                   Assert.IsTrue(posting.Join(5000))
+                   extraction = C_Extract
                    Ctl(main, "cmdstopextract").PerformClick()
                    Assert.IsTrue(extraction.Join(5000))
                    Assert.IsFalse(Ctl(main, "Timer1").Enabled)

@@ -10,7 +10,7 @@ Public Class PostTests
     End Sub
 
     ''' <summary>A port on 127.0.0.1 where nothing listens.</summary>
-    Private Shared Function FreePort() As Integer
+    Friend Shared Function FreePort() As Integer
         Dim probe As New TcpListener(IPAddress.Loopback, 0)
         probe.Start()
         FreePort = CType(probe.LocalEndpoint, IPEndPoint).Port
@@ -43,7 +43,10 @@ Public Class PostTests
                    Assert.That(line, Does.Contain("&NF=24350.50,2,"))
                    Assert.That(line, Does.Contain("&SPREAD=260,2,"))
                    Ctl(main, "cmddisconnect").PerformClick()
+                   ' Connecting again at once still closes the first connection.
+                   Ctl(main, "cmdconnect").PerformClick()
                    WaitFor(Function() reader.ReadLine() Is Nothing)
+                   Ctl(main, "cmddisconnect").PerformClick()
                    Assert.IsTrue(Ctl(main, "cmdconnect").Enabled)
                    Assert.IsTrue(Ctl(main, "txtserverip").Enabled)
                End Sub)

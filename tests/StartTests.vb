@@ -55,6 +55,17 @@ Public Class StartTests
                    Ctl(main, "txtodindelay").Text = "0"
                    Assert.AreEqual(1, Ctl(main, "Timer1").Interval)
                    Assert.AreEqual(1, Ctl(main, "Timer2").Interval)
+                   Ctl(main, "txtodindelay").Text = "ten"
+                   Answers.Enqueue("No")
+                   Ctl(main, "mnuexit").PerformClick()
                End Sub)
+        ' A saved rate that is no number starts as the default.
+        Dim opened As Boolean = False
+        RunApp(Sub(main)
+                   opened = True
+                   Assert.AreEqual("10", Ctl(main, "txtodindelay").Text)
+                   Assert.AreEqual(10000, Ctl(main, "Timer1").Interval)
+               End Sub)
+        Assert.IsTrue(opened)
     End Sub
 End Class
