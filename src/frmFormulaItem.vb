@@ -91,18 +91,24 @@ Public Class frmFormulaItem
             Exit Sub
         Else
             pos = dgitem.CurrentRowIndex
-            txtscript.Text = dgitem.Item(pos, 0)
-            txtshort.Text = dgitem.Item(pos, 1)
-            txtformula.Text = dgitem.Item(pos, 2)
-            txtformat.Text = dgitem.Item(pos, 3)
-            chkactive.Checked = dgitem.Item(pos, 4)
+            ' An empty grid has no row to read; a null column reads as empty or unchecked.
+            If pos < 0 OrElse pos >= CType(dgitem.DataSource, DataTable).Rows.Count Then Exit Sub
+            txtscript.Text = dgitem.Item(pos, 0) & ""
+            txtshort.Text = dgitem.Item(pos, 1) & ""
+            txtformula.Text = dgitem.Item(pos, 2) & ""
+            txtformat.Text = dgitem.Item(pos, 3) & ""
+            chkactive.Checked = Not IsDBNull(dgitem.Item(pos, 4)) AndAlso dgitem.Item(pos, 4)
         End If
     End Sub
 
     Private Sub cmddelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmddelete.Click
+        ' Like Edit, Delete needs a row picked from the grid first.
+        If txtscript.Text = "" Then
+            Exit Sub
+        End If
         Try
-            ' Rows in scriptinfo are deleted before the formulamaster row. The error message
-            ' treats any failure as a related-record conflict.
+            ' Rows in scriptinfo are deleted before the formulamaster row, and the formula's item
+            ' with it. The error message treats any failure as a related-record conflict.
             com1 = New OleDbCommand("delete from scriptinfo where scriptname=? ", con)
             com1.Parameters.AddWithValue("?", txtscript.Text)
             com1.ExecuteNonQuery()
@@ -110,6 +116,9 @@ Public Class frmFormulaItem
             com = New OleDbCommand("delete from formulamaster where scriptname=? ", con)
             com.Parameters.AddWithValue("?", txtscript.Text)
             com.ExecuteNonQuery()
+            scom1 = New SQLiteCommand("delete from itemdata where itemname=@shortname", scon)
+            scom1.Parameters.AddWithValue("@shortname", txtshort.Text)
+            scom1.ExecuteNonQuery()
 
             MsgBox("Record Deleted", MsgBoxStyle.OkOnly, "Delete Record")
             Call ClearText()
@@ -158,7 +167,7 @@ Public Class frmFormulaItem
                             com.ExecuteNonQuery()
                             ' The value list must have one entry per part_query column: the short
                             ' name, the computed value, then fixed literals. Only Add creates this
-                            ' row; Edit leaves itemdata unchanged.
+                            ' row; Edit renames it and gives it the new value.
                             scom1 = New SQLiteCommand("insert into itemdata(" & part_query & ") values (@shortname," & _
                                                       Val(result) & ",2,0,2,0,2,0,2,0,2,0,2,0,2,0,2,0,2,0,2,0,2,0,2,0,2,0,2,0,2)", scon)
                             scom1.Parameters.AddWithValue("@shortname", txtshort.Text)
@@ -173,6 +182,12 @@ Public Class frmFormulaItem
                         com.Parameters.AddWithValue("?", chkactive.Checked)
                         com.Parameters.AddWithValue("?", txtscript.Text)
                         com.ExecuteNonQuery()
+                        ' The grid row picked for the edit still holds the old short name.
+                        scom1 = New SQLiteCommand("update itemdata set itemname=@shortname,value1=@value where itemname=@oldname", scon)
+                        scom1.Parameters.AddWithValue("@shortname", txtshort.Text)
+                        scom1.Parameters.AddWithValue("@value", CStr(Val(result)))
+                        scom1.Parameters.AddWithValue("@oldname", dgitem.Item(pos, 1) & "")
+                        scom1.ExecuteNonQuery()
 
                         MsgBox("Record Updated", MsgBoxStyle.OkOnly, "Update Record")
                     End If

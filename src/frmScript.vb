@@ -78,16 +78,22 @@ Public Class frmScript
         ' in progress is not overwritten.
         If cmdsave.Enabled = False Then
             pos = dgscript.CurrentRowIndex
+            ' An empty grid has no row to read; a null column reads as empty or unchecked.
+            If pos < 0 OrElse pos >= CType(dgscript.DataSource, DataTable).Rows.Count Then Exit Sub
             ' Columns 0 to 3 follow the scriptmaster column order: name, short name, active, use
             ' expiry.
-            txtscript.Text = dgscript.Item(pos, 0)
-            txtshort.Text = dgscript.Item(pos, 1)
-            chkactive.Checked = dgscript.Item(pos, 2)
-            chkexp.Checked = dgscript.Item(pos, 3)
+            txtscript.Text = dgscript.Item(pos, 0) & ""
+            txtshort.Text = dgscript.Item(pos, 1) & ""
+            chkactive.Checked = Not IsDBNull(dgscript.Item(pos, 2)) AndAlso dgscript.Item(pos, 2)
+            chkexp.Checked = Not IsDBNull(dgscript.Item(pos, 3)) AndAlso dgscript.Item(pos, 3)
         End If
     End Sub
 
     Private Sub cmddelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmddelete.Click
+        ' Like Edit, Delete needs a row picked from the grid first.
+        If txtscript.Text = "" Then
+            Exit Sub
+        End If
         Try
             ' The master row goes first; if that delete throws, the scriptinfo delete never runs
             ' and the child-table message is shown.

@@ -32,7 +32,7 @@ Public Class frmSelectOdin
                 rbdiet.Checked = True
             End If
         Catch Exp As Exception
-
+            rbdiet.Checked = True
         End Try
     End Sub
 End Class

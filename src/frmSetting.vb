@@ -13,12 +13,13 @@ Public Class frmSetting
         NumberSystem = CBool(Application.CommonAppDataRegistry.GetValue("NumberSystem"))
         Sep = CStr(Application.CommonAppDataRegistry.GetValue("Separator"))
         Panel2.Hide()
+        ' The separator is shown in either mode, so Save keeps it for month mode.
+        txtsep.Text = Sep
         If NumberSystem = True Then
             rdonumber.Checked = True
         Else
             rdomonth.Checked = True
             Panel2.Show()
-            txtsep.Text = Sep
         End If
 
     End Sub

@@ -53,6 +53,14 @@ Public Class MasterTests
                    Ctl(form, "cmddelete").PerformClick()
                    Assert.AreEqual("1 Records", Ctl(form, "lblcount").Text)
                    Assert.AreEqual("SILVER", Ctl(form, "dgscript").Item(0, 0))
+
+                   ExtractTests.Master("insert into scriptmaster (scriptname) values (?)", "ZINC")
+                   Ctl(form, "cmdclose").PerformClick()
+                   Ctl(main, "mnuscript").PerformClick()
+                   form = ScriptMaster
+                   Click(Ctl(form, "dgscript"), 1)
+                   Assert.AreEqual("ZINC", Ctl(form, "txtscript").Text)
+                   Assert.IsFalse(Ctl(form, "chkexp").Checked)
                End Sub)
     End Sub
 
@@ -95,6 +103,16 @@ Public Class MasterTests
                    Click(Ctl(form, "dgitem"), 0)
                    Ctl(form, "cmddelete").PerformClick()
                    Assert.AreEqual("0 Records", Ctl(form, "lblcount").Text)
+                   Assert.IsNull(Item("ABSUM", "value1"))
+
+                   ExtractTests.Master("insert into formulamaster (scriptname, formula) values (?,?)", "TWO", "1 + 1")
+                   Ctl(form, "cmdclose").PerformClick()
+                   Ctl(main, "mnuformula").PerformClick()
+                   form = FormulaMaster
+                   Click(Ctl(form, "dgitem"), 0)
+                   Assert.AreEqual("TWO", Ctl(form, "txtscript").Text)
+                   Assert.AreEqual("", Ctl(form, "txtshort").Text)
+                   Assert.IsFalse(Ctl(form, "chkactive").Checked)
                End Sub)
     End Sub
 
@@ -105,13 +123,27 @@ Public Class MasterTests
                    Dim form As frmColumnNames = ColNames
                    Assert.AreEqual("Expiry Date", Ctl(form, "txtcol5").Text)
                    Ctl(form, "txtcol2").Text = "Close"
-                   Ctl(form, "txtcol6").Text = "Volume"
+                   Ctl(form, "txtcol6").Text = "Low Volume"
                    Ctl(form, "cmdsave").PerformClick()
                    Ctl(form, "cmdclose").PerformClick()
-                   ' The window manager activates the main window again; Xvfb has none.
-                   main.GetType().GetMethod("OnActivated", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, {EventArgs.Empty})
-                   Assert.AreEqual({"LTP", "Close", "High", "Low", "Expiry Date", "Volume"}, Texts(Ctl(main, "chklstcols").Items))
+                   Activate(main)
+                   Assert.AreEqual({"LTP", "Close", "High", "Low", "Expiry Date", "Low Volume"}, Texts(Ctl(main, "chklstcols").Items))
+
+                   ' Checks not yet saved outlive the activation; a name inside another is not one of them.
+                   Ctl(main, "chklstcols").SetItemChecked(5, True)
+                   Ctl(main, "mnusetting").PerformClick()
+                   Ctl(ExpSetting, "cmdclose").PerformClick()
+                   Activate(main)
+                   Assert.AreEqual({"Low Volume"}, Texts(Ctl(main, "chklstcols").CheckedItems))
+                   Answers.Enqueue("No")
+                   Ctl(main, "mnuexit").PerformClick()
                End Sub)
+        RunApp(Sub(main) Assert.AreEqual({"Low Volume"}, Texts(Ctl(main, "chklstcols").CheckedItems)))
+    End Sub
+
+    ''' <summary>The window manager activates the main window again when a window closes; Xvfb has none.</summary>
+    Private Shared Sub Activate(ByVal main As frmMain)
+        main.GetType().GetMethod("OnActivated", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, {EventArgs.Empty})
     End Sub
 
     <Test>
@@ -156,6 +188,16 @@ Public Class MasterTests
 
                    Ctl(main, "mnusetting").PerformClick()
                    Assert.IsTrue(Ctl(ExpSetting, "rdomonth").Checked)
+                   Assert.AreEqual("-", Ctl(ExpSetting, "txtsep").Text)
+
+                   ' In number mode the stored separator is kept for month mode.
+                   Ctl(ExpSetting, "rdonumber").Checked = True
+                   Ctl(ExpSetting, "cmdsave").PerformClick()
+                   Ctl(ExpSetting, "cmdclose").PerformClick()
+                   Ctl(main, "mnusetting").PerformClick()
+                   Ctl(ExpSetting, "cmdsave").PerformClick()
+                   Assert.AreEqual("-", Application.CommonAppDataRegistry.GetValue("Separator"))
+                   Ctl(ExpSetting, "rdomonth").Checked = True
                    Assert.AreEqual("-", Ctl(ExpSetting, "txtsep").Text)
                End Sub)
     End Sub
