@@ -23,10 +23,7 @@ Partial Public Class frmMain
             ' Settings are saved before the prompt, so they are written even when the user answers
             ' No.
             SaveToFile()
-            Dim strMessage As String = MessageBox.Show("Are You Sure Want To Quit From This Application ?", "Odin Postdata on Server", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-            ' MessageBox.Show returns a DialogResult, whose numeric code is compared with vbNo
-            ' here.
-            If CDbl(strMessage) = vbNo Then
+            If MessageBox.Show("Are You Sure Want To Quit From This Application ?", "Odin Postdata on Server", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
                 Exit Sub
             End If
             gFlag = True
@@ -325,7 +322,7 @@ Partial Public Class frmMain
             ' The command makes the list view copy its rows to the clipboard, so the clipboard has
             ' to be read after it and before the next window is asked.
             SendMessage(hWnd, WM_COMMAND, W_PARA, IntPtr.Zero)
-            WindowText = CStr(Clipboard.GetText())
+            WindowText = Clipboard.GetText()
             SendMessage(hWnd, 775, 0&, IntPtr.Zero)
         End If
     End Function
