@@ -12,7 +12,6 @@ Module MainModule
     Public da As OleDbDataAdapter
     Public scon As SQLiteConnection
     Public scom1 As SQLiteCommand
-    Public sdr1 As SQLiteDataReader
     Public sda As SQLiteDataAdapter
     ' The itemdata fields: itemname, then a value and a change field for each of the 15 columns
     Public part_query As String

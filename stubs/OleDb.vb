@@ -86,12 +86,6 @@ Namespace Global.System.Data.OleDb
             End Get
         End Property
 
-        Default Public ReadOnly Property Item(ByVal ordinal As Integer) As Object
-            Get
-                Return reader(ordinal)
-            End Get
-        End Property
-
         Public Sub Close()
             reader.Close()
         End Sub
