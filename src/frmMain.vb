@@ -414,9 +414,9 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub ExtractData()
         Dim ocon As New OleDbConnection(MasterConnectionString())
-        Dim icon As New SQLiteConnection(ItemConnectionString())
+        Dim itemcon As New SQLiteConnection(ItemConnectionString())
         ocon.Open()
-        icon.Open()
+        itemcon.Open()
         Dim last As String = ""
         ' A released worker ends even when a new start has cleared gFlag again.
         Do Until gFlag OrElse C_Extract IsNot Threading.Thread.CurrentThread
@@ -429,9 +429,9 @@ Partial Public Class frmMain
                 gCounter = 0
                 last = data
                 ' The grid and the senders see a pass's items all at once.
-                Using pass As SQLiteTransaction = icon.BeginTransaction()
+                Using pass As SQLiteTransaction = itemcon.BeginTransaction()
                     Try
-                        UpdateItems(data, ocon, icon)
+                        UpdateItems(data, ocon, itemcon)
                     Catch ex As Exception
                         GlobalText = GlobalText.Insert(0, ex.Message & vbCrLf)
                     End Try
@@ -441,7 +441,7 @@ Partial Public Class frmMain
             Threading.Thread.Sleep(gDelay)
         Loop
         ocon.Close()
-        icon.Close()
+        itemcon.Close()
     End Sub
 
     ''' <summary>
@@ -449,7 +449,7 @@ Partial Public Class frmMain
     ''' script gives the item named by its short name (with the expiry suffix where the script
     ''' uses it) the checked columns' values; then every active formula is evaluated again.
     ''' </summary>
-    Private Sub UpdateItems(ByVal data As String, ByVal ocon As OleDbConnection, ByVal icon As SQLiteConnection)
+    Private Sub UpdateItems(ByVal data As String, ByVal ocon As OleDbConnection, ByVal itemcon As SQLiteConnection)
         Dim expiryField As Integer = 0
         Dim cmd As New OleDbCommand("select * from columnnames", ocon)
         Dim reader As OleDbDataReader = cmd.ExecuteReader
@@ -480,7 +480,7 @@ Partial Public Class frmMain
                     For Each index As Integer In chklstcols.CheckedIndices
                         If index + 1 < fields.Length Then values(index + 1) = fields(index + 1).Trim
                     Next
-                    SetItem(itemname, values, icon)
+                    SetItem(itemname, values, itemcon)
                     Exit For
                 End If
             Next
@@ -491,8 +491,8 @@ Partial Public Class frmMain
         For Each formula As DataRow In formulas.Rows
             If formula("active") Then
                 Dim values As New Dictionary(Of Integer, String)
-                values(1) = Val(EvaluateFormula(formula("formula"), formula("valueformat"), icon))
-                SetItem(formula("shortname"), values, icon)
+                values(1) = Val(EvaluateFormula(formula("formula"), formula("valueformat"), itemcon))
+                SetItem(formula("shortname"), values, itemcon)
             End If
         Next
     End Sub
@@ -501,8 +501,8 @@ Partial Public Class frmMain
     ''' Gives an item the values of the column numbers in values, each with its change mark:
     ''' 1 up, 0 down, 2 unchanged. An item met for the first time is inserted, its marks 2.
     ''' </summary>
-    Private Sub SetItem(ByVal itemname As String, ByVal values As Dictionary(Of Integer, String), ByVal icon As SQLiteConnection)
-        Dim cmd As New SQLiteCommand("select " & part_query & " from itemdata where itemname=@itemname", icon)
+    Private Sub SetItem(ByVal itemname As String, ByVal values As Dictionary(Of Integer, String), ByVal itemcon As SQLiteConnection)
+        Dim cmd As New SQLiteCommand("select " & part_query & " from itemdata where itemname=@itemname", itemcon)
         cmd.Parameters.AddWithValue("@itemname", itemname)
         Dim reader As SQLiteDataReader = cmd.ExecuteReader
         Dim found As Boolean = reader.Read
@@ -512,12 +512,12 @@ Partial Public Class frmMain
         Next
         reader.Close()
         If Not found Then
-            cmd = New SQLiteCommand("insert into itemdata(" & part_query & ") values (@itemname" & String.Concat(Enumerable.Repeat(",0,2", 15)) & ")", icon)
+            cmd = New SQLiteCommand("insert into itemdata(" & part_query & ") values (@itemname" & String.Concat(Enumerable.Repeat(",0,2", 15)) & ")", itemcon)
             cmd.Parameters.AddWithValue("@itemname", itemname)
             cmd.ExecuteNonQuery()
         End If
         For Each n As Integer In values.Keys
-            cmd = New SQLiteCommand("update itemdata set value" & n & "=@value,change" & n & "=@change where itemname=@itemname", icon)
+            cmd = New SQLiteCommand("update itemdata set value" & n & "=@value,change" & n & "=@change where itemname=@itemname", itemcon)
             cmd.Parameters.AddWithValue("@value", values(n))
             cmd.Parameters.AddWithValue("@change", If(Val(values(n)) > old(n), 1, If(Val(values(n)) < old(n), 0, 2)))
             cmd.Parameters.AddWithValue("@itemname", itemname)
@@ -529,9 +529,9 @@ Partial Public Class frmMain
     ''' The items as one text for the server and the web address: for each itemdata row its
     ''' itemname, "=", and its next NoCols - 1 fields joined by ","; the rows joined by "&amp;".
     ''' </summary>
-    Private Function ItemsText(ByVal icon As SQLiteConnection) As String
+    Private Function ItemsText(ByVal itemcon As SQLiteConnection) As String
         Dim items As New DataTable
-        Dim adapter As New SQLiteDataAdapter("select " & part_query & " from itemdata", icon)
+        Dim adapter As New SQLiteDataAdapter("select " & part_query & " from itemdata", itemcon)
         adapter.Fill(items)
         Dim rows As New List(Of String)
         For Each row As DataRow In items.Rows
@@ -566,12 +566,12 @@ Partial Public Class frmMain
 
     ''' <summary>Sends the items as one line every refresh interval until gPFlag is set or C_Post is released, then closes the connection.</summary>
     Private Sub PostToServer(ByVal client As Net.Sockets.TcpClient)
-        Dim icon As New SQLiteConnection(ItemConnectionString())
-        icon.Open()
+        Dim itemcon As New SQLiteConnection(ItemConnectionString())
+        itemcon.Open()
         Try
             Dim writer As New StreamWriter(client.GetStream())
             Do Until gPFlag OrElse C_Post IsNot Threading.Thread.CurrentThread
-                writer.WriteLine(ItemsText(icon))
+                writer.WriteLine(ItemsText(itemcon))
                 writer.Flush()
                 Threading.Thread.Sleep(gDelay)
             Loop
@@ -579,7 +579,7 @@ Partial Public Class frmMain
             GlobalText = GlobalText.Insert(0, ex.Message & vbCrLf)
         End Try
         client.Close()
-        icon.Close()
+        itemcon.Close()
     End Sub
 
     Private Sub cmdstartpost_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdstartpost.Click
@@ -597,13 +597,13 @@ Partial Public Class frmMain
 
     ''' <summary>Posts the items to the PostData URL every interval (ms) until gSFlag is set or C_PostS is released.</summary>
     Private Sub PostToURL(ByVal url As String, ByVal interval As Double)
-        Dim icon As New SQLiteConnection(ItemConnectionString())
-        icon.Open()
+        Dim itemcon As New SQLiteConnection(ItemConnectionString())
+        itemcon.Open()
         Do Until gSFlag OrElse C_PostS IsNot Threading.Thread.CurrentThread
             Try
                 Using web As New Net.WebClient
                     web.Headers(Net.HttpRequestHeader.ContentType) = "application/x-www-form-urlencoded"
-                    web.UploadString(url, ItemsText(icon))
+                    web.UploadString(url, ItemsText(itemcon))
                 End Using
                 GlobalText = GlobalText.Insert(0, "Data Posted on Server." & Now & vbCrLf)
             Catch ex As Exception
@@ -611,7 +611,7 @@ Partial Public Class frmMain
             End Try
             Threading.Thread.Sleep(interval)
         Loop
-        icon.Close()
+        itemcon.Close()
     End Sub
 
     Public Sub SaveToFile()
