@@ -17,24 +17,21 @@ Public Class PostTests
         probe.Stop()
     End Function
 
-    ''' <summary>Connect To Server, to a listener of the test's, enables Start Postdata.</summary>
-    Friend Shared Sub ConnectToServer(ByVal main As frmMain)
+    ''' <summary>Connect To Server, to a listener of the test's, enables Start Postdata; gives the listener.</summary>
+    Friend Shared Function ConnectToServer(ByVal main As frmMain) As TcpListener
         Dim server As New TcpListener(IPAddress.Loopback, 0)
         server.Start()
         Ctl(main, "txtserverip").Text = "127.0.0.1"
         Ctl(main, "txtport").Text = CType(server.LocalEndpoint, IPEndPoint).Port
         Ctl(main, "cmdconnect").PerformClick()
-    End Sub
+        Return server
+    End Function
 
     <Test>
     Public Sub ConnectSendsTheItemsUntilDisconnect()
-        Dim server As New TcpListener(IPAddress.Loopback, 0)
-        server.Start()
         RunApp(Sub(main)
                    ExtractTests.StartExtract(main)
-                   Ctl(main, "txtserverip").Text = "127.0.0.1"
-                   Ctl(main, "txtport").Text = CType(server.LocalEndpoint, IPEndPoint).Port
-                   Ctl(main, "cmdconnect").PerformClick()
+                   Dim server As TcpListener = ConnectToServer(main)
                    Assert.IsFalse(Ctl(main, "cmdconnect").Enabled)
                    Assert.IsTrue(Ctl(main, "cmdstartpost").Enabled)
                    Dim reader As New StreamReader(server.AcceptTcpClient().GetStream())
@@ -49,8 +46,8 @@ Public Class PostTests
                    Ctl(main, "cmddisconnect").PerformClick()
                    Assert.IsTrue(Ctl(main, "cmdconnect").Enabled)
                    Assert.IsTrue(Ctl(main, "txtserverip").Enabled)
+                   server.Stop()
                End Sub)
-        server.Stop()
     End Sub
 
     <Test>
